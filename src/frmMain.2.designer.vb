@@ -1,0 +1,57 @@
+Partial Class frmMain
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents ToolStripContainer1 As System.Windows.Forms.ToolStripContainer
+    Friend WithEvents MenuStrip1 As System.Windows.Forms.MenuStrip
+    Friend WithEvents DateiToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents AnsichtToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents HOAIAusgabeToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ExtrasToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents FragezeichenToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStrip1 As System.Windows.Forms.ToolStrip
+    Friend WithEvents tsbNeu As System.Windows.Forms.ToolStripButton
+    Friend WithEvents SplitContainer1 As System.Windows.Forms.SplitContainer
+    Friend WithEvents gbxHonorartafel As System.Windows.Forms.GroupBox
+    Friend WithEvents gbxGrundhonorar As System.Windows.Forms.GroupBox
+    Friend WithEvents tsbOeffnen As System.Windows.Forms.ToolStripButton
+    Friend WithEvents tsbSpeichern As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStripSeparator1 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents tsbDrucken As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStripButton5 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents tsbExportToWord As System.Windows.Forms.ToolStripButton
+    Friend WithEvents tsbExportToExcel As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStripSeparator2 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents tsbWebUpdate As System.Windows.Forms.ToolStripButton
+    Friend WithEvents tsbBarometer As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStripSeparator3 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents tsbInfo As System.Windows.Forms.ToolStripButton
+    Friend WithEvents mnuNeu As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuOeffnen As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator4 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents mnuSpeichern As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuSpeichernUnter As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator5 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents mnuDrucken As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator6 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents mnuBeenden As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents KompaktToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ErweitertToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator7 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents BarometerToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnu2002 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator8 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents mnuTafelfortschreibung As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuAHOh As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuHIV As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuLineareExtrapolation As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuOptionen As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuHilfe As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator9 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents mnuInfo As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents cbxParargraph As System.Windows.Forms.ComboBox
+    Friend WithEvents Label1 As System.Windows.Forms.Label
+    Friend WithEvents txtEingangsangabe As System.Windows.Forms.TextBox
+    Friend WithEvents txtHonorarsatz As System.Windows.Forms.TextBox
+    Friend WithEvents cbxhonorarsatz As System.Windows.Forms.ComboBox
+    Friend WithEvents cbxHonorarzone As System.Windows.Forms.ComboBox
+End Class
