@@ -270,6 +270,7 @@ Partial Public Class frmMain
                 ' Closing here runs FormClosing. DataChanged was cleared in Load, so no save
                 ' prompt appears.
                 Me.Close()
+                Exit Sub
 
             End If
 

@@ -1,0 +1,117 @@
+Imports System.IO
+Imports HOAI30
+
+''' <summary>
+''' Saving and opening a calculation (.hbr), from the menu and as the program's argument.
+''' </summary>
+Public Class DateiTests
+
+    Private ReadOnly Datei As String = Path.Combine(Path.GetTempPath(), "HOAI30-Test.hbr")
+
+    ''' <summary>
+    ''' A calculation in HOAI 2002 (§ 16) with every kind of value the file holds.
+    ''' </summary>
+    Private Function Berechnung2002() As frmMain
+        Dim Fenster = Hauptfenster()
+        Fenster.mnu2002.PerformClick()
+        Fenster.cbxHonorarzone.SelectedIndex = 2
+        Fenster.cbxhonorarsatz.SelectedIndex = 7
+        Eingeben(Fenster.txtHonorarsatz, "12,5")
+        Eingeben(Fenster.txtEingangsangabe, "480.000")
+        Fenster.optLeistungsbildSub2.Checked = True
+        Bewerten(Fenster, 4, 20)
+        Fenster.chkUmbauten.Checked = True
+        Eingeben(Fenster.txtUmbauSatz, "33")
+        Eingeben(Fenster.txtBesondereLeistungen, "1.234,5")
+        Fenster.chkBesondereLeistungenNebenkostenwirksam.Checked = True
+        Eingeben(Fenster.txtNebenkostensatz, "6")
+        Return Fenster
+    End Function
+
+    Private Function Anzeige(ByVal Fenster As frmMain) As String
+        Return String.Join("|", Fenster.Text, Fenster.cbxParargraph.Text, Fenster.cbxHonorarzone.Text, Fenster.txtHonorarsatz.Text, Fenster.txtEingangsangabe.Text, Fenster.txtGrundhonorar.Text, Fenster.optLeistungsbildSub2.Checked, Fenster.txtGesamtbewertung.Text, Fenster.chkUmbauten.Checked, Fenster.txtUmbauSatz.Text, Fenster.txtBesondereLeistungen.Text, Fenster.chkBesondereLeistungenNebenkostenwirksam.Checked, Fenster.txtNebenkosten.Text, Fenster.txtBruttohonorar.Text)
+    End Function
+
+    <Fact>
+    Public Sub GespeicherteBerechnungOeffnetSichWieGespeichert()
+        File.Delete(Datei)
+        Dim Fenster = Berechnung2002()
+        Dim Vorher As String = Anzeige(Fenster)
+        Beantworten(Sub() Fenster.mnuSpeichernUnter.PerformClick(), Datei)
+        Assert.True(File.Exists(Datei))
+        Assert.False(Standard.MyHonorarberechnung.DataChanged)
+
+        Fenster = Hauptfenster()
+        Beantworten(Sub() Fenster.mnuOeffnen.PerformClick(), Datei)
+        Assert.Equal(Vorher, Anzeige(Fenster))
+        Assert.Equal("HOAI-Honorarrechner 3.0, HOAI 2002", Fenster.Text)
+        Assert.False(Standard.MyHonorarberechnung.DataChanged)
+    End Sub
+
+    <Fact>
+    Public Sub AbgebrochenesSpeichernBeimSchliessenHaeltDasFensterOffen()
+        Dim Fenster = Hauptfenster()
+        Eingeben(Fenster.txtEingangsangabe, "300.000")
+        Dim Titel = Beantworten(Sub() Fenster.Close(), DialogResult.Yes, DialogResult.Cancel)
+        Assert.Equal({"HOAI-Honorarrechner", "Save As"}, Titel)
+        Assert.True(Fenster.Visible)
+        Assert.True(Standard.MyHonorarberechnung.DataChanged)
+    End Sub
+
+    <Fact>
+    Public Sub BeschaedigteDateiLaesstDieBerechnungUnveraendert()
+        File.WriteAllText(Datei, "Ausgabe=6" & vbLf & "Tafel=0" & vbLf & "Zone=9")
+        Dim Fenster = Hauptfenster()
+        Eingeben(Fenster.txtEingangsangabe, "300.000")
+        Dim Vorher As String = Anzeige(Fenster)
+        Beantworten(Sub() Fenster.mnuOeffnen.PerformClick(), DialogResult.No, Datei)
+        Assert.Equal(Vorher, Anzeige(Fenster))
+        Assert.Equal("", Standard.MyHonorarberechnung.UserFileName)
+    End Sub
+
+    ''' <summary>
+    ''' The program started with the file shows its name (answered through the X display), then
+    ''' saves with Ctrl+S what it opened, into the same file.
+    ''' </summary>
+    <Fact>
+    Public Sub StartMitDateiOeffnetSie()
+        File.Delete(Datei)
+        Dim Fenster = Berechnung2002()
+        Standard.MyHonorarberechnung.UserFileName = Datei
+        Fenster.mnuSpeichern.PerformClick()
+        Dim Inhalt As String = File.ReadAllText(Datei)
+        File.SetLastWriteTime(Datei, Now.AddHours(-1))
+        Beantworten(Sub() Fenster.Close(), DialogResult.No)
+
+        Dim Programm As String = Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "HOAI30.exe")
+        Using Prozess As Process = Process.Start(New ProcessStartInfo("mono", """" & Programm & """ """ & Datei & """") With {.UseShellExecute = False})
+            Try
+                Tastatur(Path.GetFileName(Programm).Replace(".exe", ""), "Return")
+                Tastatur("HOAI-Honorarrechner 3.0, HOAI 2002", "ctrl+s")
+                For i As Integer = 1 To 100
+                    If File.GetLastWriteTime(Datei) > Now.AddMinutes(-1) Then Exit For
+                    Threading.Thread.Sleep(100)
+                Next
+                Assert.True(File.GetLastWriteTime(Datei) > Now.AddMinutes(-1))
+                Assert.Equal(Inhalt, File.ReadAllText(Datei))
+            Finally
+                If Not Prozess.HasExited Then Prozess.Kill()
+            End Try
+        End Using
+    End Sub
+
+    ''' <summary>
+    ''' Waits for the shown window with this title and sends it the keys.
+    ''' </summary>
+    Private Sub Tastatur(ByVal Titel As String, ByVal Tasten As String)
+        For i As Integer = 1 To 100
+            Using Suche As Process = Process.Start(New ProcessStartInfo("xdotool", "search --onlyvisible --name """ & Titel & """ windowfocus --sync sleep 0.5 key " & Tasten) With {.UseShellExecute = False, .RedirectStandardOutput = True, .RedirectStandardError = True})
+                Suche.WaitForExit()
+                If Suche.ExitCode = 0 Then Exit Sub
+            End Using
+            Threading.Thread.Sleep(200)
+        Next
+        Throw New TimeoutException(Titel)
+    End Sub
+
+End Class
