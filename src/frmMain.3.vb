@@ -538,6 +538,7 @@ Partial Public Class frmMain
         MyHonorarberechnung.TafelCurrent = My.Settings.HOAITafel
 
         MyHonorarberechnung.UserFileName = ""
+        MyHonorartafel = MyHonorarberechnung.Honorartafeln(MyHonorarberechnung.TafelCurrent)
 
 
         With MyHonorartafel
@@ -592,7 +593,10 @@ Partial Public Class frmMain
         ' Cleared last, so the resets above are not counted as unsaved changes.
         MyHonorarberechnung.DataChanged = False
 
+        ' As on opening a file, the combo handlers keep still while the lists are refilled.
+        MyHonorarberechnung.LoadingInProgress = True
         MyRechnerForm.ReDraw(True)
+        MyHonorarberechnung.LoadingInProgress = False
 
     End Sub
 

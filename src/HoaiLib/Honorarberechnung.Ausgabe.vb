@@ -207,7 +207,7 @@ Partial Public Class Honorarberechnung
                     Exit Sub
                 End If
                 e.Graphics.DrawString(mDruckzeilen(mDruckzeile)(0), Schrift, Brushes.Black, mPageBorderLeft * Punkte, y)
-                e.Graphics.DrawString(mDruckzeilen(mDruckzeile)(1), Schrift, Brushes.Black, (mPageBorderLeft + 400) * Punkte, y)
+                e.Graphics.DrawString(mDruckzeilen(mDruckzeile)(1), Schrift, Brushes.Black, (mPageBorderLeft + 440) * Punkte, y)
                 y += Hoehe
                 mDruckzeile += 1
             Loop

@@ -49,6 +49,18 @@ Public Class DateiTests
     End Sub
 
     <Fact>
+    Public Sub NeuBeginntNachRueckfrageMitDerTafelAusDenEinstellungen()
+        Dim Fenster = Berechnung2002()
+        Assert.Contains("HOAI-Honorarrechner", Beantworten(Sub() Fenster.mnuNeu.PerformClick(), DialogResult.No))
+        Assert.Equal("HOAI-Honorarrechner 3.0, HOAI 2009", Fenster.Text)
+        Assert.Equal("§ 34", Fenster.cbxParargraph.Text)
+        Assert.Equal("25.565,00 €", Fenster.txtEingangsangabe.Text)
+        Assert.Equal("Mindestsatz", Fenster.cbxhonorarsatz.Text)
+        Assert.Equal("2.291,10 €", Fenster.txtNettohonorar.Text)
+        Assert.False(Standard.MyHonorarberechnung.DataChanged)
+    End Sub
+
+    <Fact>
     Public Sub AbgebrochenesSpeichernBeimSchliessenHaeltDasFensterOffen()
         Dim Fenster = Hauptfenster()
         Eingeben(Fenster.txtEingangsangabe, "300.000")
