@@ -129,8 +129,6 @@ Partial Public Class Honorarberechnung
         mHonorartafeln.Clear()
         mHonorartafeln.AddRange(Liste)
         AusgabeGewaehlt = Ausgabe
-        EuroStattDM = mEuroStattDM
-        InterPolAufNull = mInterPolAufNull
         mTafelCurrent = CShort(Werte("Tafel"))
         mBesondereLeistungen = Sonstiges(0)
         mNebenkostensatz = Sonstiges(1)

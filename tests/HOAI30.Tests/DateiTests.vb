@@ -96,20 +96,22 @@ Public Class DateiTests
         Beantworten(Sub() Fenster.Close(), DialogResult.No)
 
         Dim Programm As String = Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "HOAI30.exe")
-        Using Prozess As Process = Process.Start(New ProcessStartInfo("mono", """" & Programm & """ """ & Datei & """") With {.UseShellExecute = False})
-            Try
-                Tastatur(Path.GetFileName(Programm).Replace(".exe", ""), "Return")
-                Tastatur("HOAI-Honorarrechner 3.0, HOAI 2002", "ctrl+s")
-                For i As Integer = 1 To 100
-                    If File.GetLastWriteTime(Datei) > Now.AddMinutes(-1) Then Exit For
-                    Threading.Thread.Sleep(100)
-                Next
-                Assert.True(File.GetLastWriteTime(Datei) > Now.AddMinutes(-1))
-                Assert.Equal(Inhalt, File.ReadAllText(Datei))
-            Finally
-                If Not Prozess.HasExited Then Prozess.Kill()
-            End Try
-        End Using
+        MitProbezeit(0, Sub()
+                            Using Prozess As Process = Process.Start(New ProcessStartInfo("mono", """" & Programm & """ """ & Datei & """") With {.UseShellExecute = False})
+                                Try
+                                    Tastatur(Path.GetFileName(Programm).Replace(".exe", ""), "Return")
+                                    Tastatur("HOAI-Honorarrechner 3.0, HOAI 2002", "ctrl+s")
+                                    For i As Integer = 1 To 100
+                                        If File.GetLastWriteTime(Datei) > Now.AddMinutes(-1) Then Exit For
+                                        Threading.Thread.Sleep(100)
+                                    Next
+                                Finally
+                                    If Not Prozess.HasExited Then Prozess.Kill()
+                                End Try
+                            End Using
+                        End Sub)
+        Assert.True(File.GetLastWriteTime(Datei) > Now.AddMinutes(-1))
+        Assert.Equal(Inhalt, File.ReadAllText(Datei))
     End Sub
 
     ''' <summary>

@@ -12,9 +12,37 @@ Imports HOAI30
 Public Module Programm
 
     ''' <summary>
+    ''' Runs Aktion with the trial's first run that many days back, and gives the user's own trial
+    ''' dates back afterwards.
+    ''' </summary>
+    Friend Sub MitProbezeit(ByVal Tage As Integer, ByVal Aktion As Action)
+        Const Pfad As String = "System_ID\Installer"
+        Dim Namen() As String = {"FR_key30", "LR_key30"}
+        Dim Werte() As Object
+        Using Schluessel As Microsoft.Win32.RegistryKey = Microsoft.Win32.Registry.CurrentUser.CreateSubKey(Pfad)
+            Werte = Array.ConvertAll(Namen, Function(Name) Schluessel.GetValue(Name))
+            Schluessel.SetValue(Namen(0), Today.AddDays(-Tage))
+            Schluessel.SetValue(Namen(1), Today)
+        End Using
+        Try
+            Aktion()
+        Finally
+            If Werte(0) Is Nothing Then
+                Microsoft.Win32.Registry.CurrentUser.DeleteSubKeyTree(Pfad, False)
+            Else
+                Using Schluessel As Microsoft.Win32.RegistryKey = Microsoft.Win32.Registry.CurrentUser.CreateSubKey(Pfad)
+                    For i As Integer = 0 To 1
+                        If Werte(i) IsNot Nothing Then Schluessel.SetValue(Namen(i), Werte(i))
+                    Next
+                End Using
+            End If
+        End Try
+    End Sub
+
+    ''' <summary>
     ''' A fresh main window on the settings' defaults, the trial's first run that many days back:
     ''' the window before is closed unsaved, and the calculation that its closing released is
-    ''' created anew, as at the program's start. Returns the titles of the messages answered.
+    ''' created anew, as at the program's start. Meldungen gets the titles of the messages answered.
     ''' </summary>
     Friend Function Hauptfenster(Optional ByVal Probetage As Integer = 0, Optional ByRef Meldungen As List(Of String) = Nothing) As frmMain
         Thread.CurrentThread.CurrentCulture = New CultureInfo("de-DE")
@@ -24,16 +52,14 @@ Public Module Programm
         Dim Alt As frmMain = HOAI30.My.MyProject.Forms.frmMain
         If Alt.Visible Then Beantworten(Sub() Alt.Close(), DialogResult.No)
         Berechnungstarten()
-        Using Schluessel As Microsoft.Win32.RegistryKey = Microsoft.Win32.Registry.CurrentUser.CreateSubKey("System_ID\Installer")
-            Schluessel.SetValue("FR_key30", Today.AddDays(-Probetage))
-            Schluessel.SetValue("LR_key30", Today)
-        End Using
         Standard.MyProtection.ActivationKey = ""
 
         ' Under the test host the program takes the host's first argument for a file to open: the
         ' two messages that follow are answered, and the name is dropped afterwards.
         Dim Fenster As frmMain = HOAI30.My.MyProject.Forms.frmMain
-        Meldungen = Beantworten(Sub() Fenster.Show(), DialogResult.OK)
+        Dim Titel As List(Of String) = Nothing
+        MitProbezeit(Probetage, Sub() Titel = Beantworten(Sub() Fenster.Show(), DialogResult.OK))
+        Meldungen = Titel
         If Standard.MyHonorarberechnung IsNot Nothing Then
             Standard.MyHonorarberechnung.ShowMessages = False
             Standard.MyHonorarberechnung.UserFileName = ""
