@@ -38,7 +38,8 @@ Public Class DateiTests
         Dim Fenster = Berechnung2002()
         Dim Vorher As String = Anzeige(Fenster)
         Beantworten(Sub() Fenster.mnuSpeichernUnter.PerformClick(), Datei)
-        Assert.True(File.Exists(Datei))
+        ' Numbers culture-independent, so that the file opens under any culture.
+        Assert.Contains("Honorarsatz=0.125", File.ReadAllLines(Datei))
         Assert.False(Standard.MyHonorarberechnung.DataChanged)
 
         Fenster = Hauptfenster()
