@@ -321,7 +321,7 @@ Public Class Honorartafel
     ''' Von (Spalte 0) and bis (Spalte 1) of the chosen zone at the input value, straight between
     ''' the two rows; Nothing where the table sets no fee.
     ''' </summary>
-    Friend Function VonBis(ByVal Eingang As Double) As Double()
+    Private Function VonBis(ByVal Eingang As Double) As Double()
         Dim Wert As Double = Tafelwert(Eingang)
         Dim Stuetze() As Honorarzeile = Stuetzzeilen(Wert)
         If Stuetze Is Nothing Then Return Nothing
@@ -349,14 +349,6 @@ Public Class Honorartafel
     End Property
 
     ''' <summary>
-    ''' The rows the fee at the input value was interpolated between, for the printed calculation
-    ''' path; Nothing where the table sets no fee.
-    ''' </summary>
-    Friend Function GenutzteZeilen() As Honorarzeile()
-        Return Stuetzzeilen(Tafelwert(mEingangsangabe))
-    End Function
-
-    ''' <summary>
     ''' How the base fee was found, for the printout: the two table rows used (in the units of
     ''' the table), von and bis of the zone at the input value, the rate and the result.
     ''' </summary>
@@ -374,7 +366,7 @@ Public Class Honorartafel
         If Wert > Honorarzeilen(Honorarzeilen.Count - 1).Spalte0 Then
             Zeilen.Add({"Lineare Fortschreibung über die letzten zwei Tafelzeilen", ""})
         ElseIf Wert < Honorarzeilen(0).Spalte0 Then
-            Zeilen.Add({If(mInterPolAufNull, "Interpolation zwischen 0 und der ersten Tafelzeile", "Fortschreibung über die ersten zwei Tafelzeilen"), ""})
+            Zeilen.Add({If(mInterPolAufNull, "Interpolation zwischen 0 und der ersten Tafelzeile", "Extrapolation über die ersten zwei Tafelzeilen"), ""})
         End If
         For Each Zeile As Honorarzeile In Stuetze
             Zeilen.Add({"Tafelzeile " & Format(Zeile.Spalte0, "#,##0.00") & Tafeleinheit, "von " & Format(Zeile.Spalten(2 * mZone + 1), "#,##0.00") & " bis " & Format(Zeile.Spalten(2 * mZone + 2), "#,##0.00") & Tafelgeld})
