@@ -21,7 +21,10 @@ Partial Public Class Honorarberechnung
         Return Wert.ToString("R", CultureInfo.InvariantCulture)
     End Function
 
-    Private Shared Function Zahl(ByVal Text As String) As Double
+    ''' <summary>
+    ''' A number as the data file and the .hbr file write it, with a point as decimal mark.
+    ''' </summary>
+    Friend Shared Function Zahl(ByVal Text As String) As Double
         Return Double.Parse(Text, CultureInfo.InvariantCulture)
     End Function
 

@@ -1,5 +1,3 @@
-Imports System.Globalization
-
 ''' <summary>
 ''' One fee table of an HOAI edition: its rows, zones and phase sets, and what the chosen zone,
 ''' rate, input value, phase ratings and surcharges give.
@@ -65,10 +63,10 @@ Public Class Honorartafel
             If Datenzeile.StartsWith("Zeilen=") Then
                 ImZeilenteil = True
             ElseIf ImZeilenteil Then
-                Zeilen.Add(New Honorarzeile(Array.ConvertAll(Datenzeile.Split(";"c), Function(s) Double.Parse(s, CultureInfo.InvariantCulture))))
+                Zeilen.Add(New Honorarzeile(Array.ConvertAll(Datenzeile.Split(";"c), AddressOf Honorarberechnung.Zahl)))
             ElseIf Char.IsDigit(Datenzeile(0)) Then
                 Dim Phase() As String = Teile(1).Split(";"c)
-                mLeistungsbilder(mLeistungsbilder.Count - 1).Add(New Leistungsphase(Phase(0), Double.Parse(Phase(1), CultureInfo.InvariantCulture), Me))
+                mLeistungsbilder(mLeistungsbilder.Count - 1).Add(New Leistungsphase(Phase(0), Honorarberechnung.Zahl(Phase(1)), Me))
             Else
                 Select Case Teile(0)
                     Case "Titel"
@@ -82,9 +80,9 @@ Public Class Honorartafel
                             mZonen.Add(New Honorarzone(Zone))
                         Next
                     Case "Umbau"
-                        mUmbausatzMin = Double.Parse(Teile(1), CultureInfo.InvariantCulture)
+                        mUmbausatzMin = Honorarberechnung.Zahl(Teile(1))
                     Case "Wiederholung"
-                        mWiederholungSatzMin = Double.Parse(Teile(1), CultureInfo.InvariantCulture)
+                        mWiederholungSatzMin = Honorarberechnung.Zahl(Teile(1))
                     Case "Leistungsbild"
                         mLeistungsbildNamen.Add(Teile(1))
                         mLeistungsbilder.Add(New List(Of Leistungsphase))
