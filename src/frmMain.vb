@@ -213,7 +213,7 @@ Partial Public Class frmMain
         ' When the form is shown.
 
         Dim myHKey As String = "System_ID\Installer"
-        ' Opened writable because the last-run date is updated on every start.
+        ' Opened writable because the last-run date is updated on every start that passes the check.
         Dim myProgKey As RegistryKey = Registry.CurrentUser.OpenSubKey(myHKey, True)
 
         ' When the key has just been created, only the dates are written. The protection dates,
@@ -234,8 +234,6 @@ Partial Public Class frmMain
                 myProgKey.SetValue("FR_key30", Today)    'Firstrun
 
             End If
-
-            myProgKey.SetValue("LR_key30", Today)    'Lastrun
 
             ' The dates are stored as text and read back with CDate, so they are parsed under the
             ' current culture.
@@ -263,8 +261,6 @@ Partial Public Class frmMain
             End Try
 
 
-            myProgKey.Close()
-
             If Standard.MyProtection.PassRegistration = False Then
 
                 ' Closing here runs FormClosing. DataChanged was cleared in Load, so no save
@@ -273,6 +269,9 @@ Partial Public Class frmMain
                 Exit Sub
 
             End If
+
+            myProgKey.SetValue("LR_key30", Today)    'Lastrun
+            myProgKey.Close()
 
         End If
 

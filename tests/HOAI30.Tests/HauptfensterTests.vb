@@ -7,7 +7,9 @@ Public Class HauptfensterTests
 
     <Fact>
     Public Sub StartZeigtDieTafelnDer2009UndDieTafelAusDenEinstellungen()
-        Dim Fenster = Hauptfenster()
+        Dim LetzterLauf As Object = Nothing
+        Dim Fenster = Hauptfenster(0, Nothing, -3, LetzterLauf)
+        Assert.Equal(Today, CDate(LetzterLauf))
         Assert.Equal(18, Fenster.cbxParargraph.Items.Count)
         Assert.Equal("§ 34", Fenster.cbxParargraph.Text)
         Assert.Equal("HOAI-Honorarrechner 3.0, HOAI 2009", Fenster.Text)
@@ -44,6 +46,16 @@ Public Class HauptfensterTests
         Dim Fenster = Hauptfenster(31, Meldungen)
         Assert.Contains("Produktregistrierung", Meldungen)
         Assert.False(Fenster.Visible)
+    End Sub
+
+    <Fact>
+    Public Sub ZurueckgestelltesSystemdatumBeendetDasProgrammUndBleibtVermerkt()
+        Dim Meldungen As List(Of String) = Nothing
+        Dim LetzterLauf As Object = Nothing
+        Dim Fenster = Hauptfenster(0, Meldungen, 5, LetzterLauf)
+        Assert.Contains("Lizenzüberprüfung", Meldungen)
+        Assert.False(Fenster.Visible)
+        Assert.Equal(Today.AddDays(5), CDate(LetzterLauf))
     End Sub
 
 End Class

@@ -12,20 +12,22 @@ Imports HOAI30
 Public Module Programm
 
     ''' <summary>
-    ''' Runs Aktion with the trial's first run that many days back, and gives the user's own trial
-    ''' dates back afterwards.
+    ''' Runs Aktion with the trial's first run that many days back and its last run Vorlauf days
+    ''' ahead, and gives the user's own trial dates back afterwards. Returns the last run that Aktion
+    ''' left stored.
     ''' </summary>
-    Friend Sub MitProbezeit(ByVal Tage As Integer, ByVal Aktion As Action)
+    Friend Function MitProbezeit(ByVal Tage As Integer, ByVal Aktion As Action, Optional ByVal Vorlauf As Integer = 0) As Object
         Const Pfad As String = "System_ID\Installer"
         Dim Namen() As String = {"FR_key30", "LR_key30"}
         Dim Werte() As Object
         Using Schluessel As Microsoft.Win32.RegistryKey = Microsoft.Win32.Registry.CurrentUser.CreateSubKey(Pfad)
             Werte = Array.ConvertAll(Namen, Function(Name) Schluessel.GetValue(Name))
             Schluessel.SetValue(Namen(0), Today.AddDays(-Tage))
-            Schluessel.SetValue(Namen(1), Today)
+            Schluessel.SetValue(Namen(1), Today.AddDays(Vorlauf))
         End Using
         Try
             Aktion()
+            Return Microsoft.Win32.Registry.CurrentUser.OpenSubKey(Pfad).GetValue(Namen(1))
         Finally
             If Werte(0) Is Nothing Then
                 Microsoft.Win32.Registry.CurrentUser.DeleteSubKeyTree(Pfad, False)
@@ -37,14 +39,15 @@ Public Module Programm
                 End Using
             End If
         End Try
-    End Sub
+    End Function
 
     ''' <summary>
     ''' A fresh main window on the settings' defaults, the trial's first run that many days back:
     ''' the window before is closed unsaved, and the calculation that its closing released is
-    ''' created anew, as at the program's start. Meldungen gets the titles of the messages answered.
+    ''' created anew, as at the program's start. Meldungen gets the titles of the messages answered,
+    ''' LetzterLauf the trial's last run as the start left it (the last run given Vorlauf days ahead).
     ''' </summary>
-    Friend Function Hauptfenster(Optional ByVal Probetage As Integer = 0, Optional ByRef Meldungen As List(Of String) = Nothing) As frmMain
+    Friend Function Hauptfenster(Optional ByVal Probetage As Integer = 0, Optional ByRef Meldungen As List(Of String) = Nothing, Optional ByVal Vorlauf As Integer = 0, Optional ByRef LetzterLauf As Object = Nothing) As frmMain
         Thread.CurrentThread.CurrentCulture = New CultureInfo("de-DE")
         Thread.CurrentPrincipal = New WindowsPrincipal(WindowsIdentity.GetCurrent())
         HOAI30.My.MySettings.Default.Reset()
@@ -58,7 +61,7 @@ Public Module Programm
         ' two messages that follow are answered, and the name is dropped afterwards.
         Dim Fenster As frmMain = HOAI30.My.MyProject.Forms.frmMain
         Dim Titel As List(Of String) = Nothing
-        MitProbezeit(Probetage, Sub() Titel = Beantworten(Sub() Fenster.Show(), DialogResult.OK))
+        LetzterLauf = MitProbezeit(Probetage, Sub() Titel = Beantworten(Sub() Fenster.Show(), DialogResult.OK), Vorlauf)
         Meldungen = Titel
         If Standard.MyHonorarberechnung IsNot Nothing Then
             Standard.MyHonorarberechnung.ShowMessages = False
