@@ -196,19 +196,26 @@ Partial Public Class Honorarberechnung
     End Sub
 
     Private Sub DruckSeite(ByVal sender As Object, ByVal e As PrintPageEventArgs)
-        ' Drawn in points; margins and PageBounds are in hundredths of an inch.
+        ' Drawn in points; margins and PageBounds are in hundredths of an inch. The font's size is
+        ' given in world units (points here), which no screen resolution converts. A label wraps
+        ' before the value column, a value before the right margin, as wide as the left one.
         Const Punkte As Single = 0.72F
         e.Graphics.PageUnit = GraphicsUnit.Point
-        Using Schrift As New Font("Arial", 9)
-            Dim Hoehe As Single = Schrift.GetHeight(e.Graphics)
+        Using Schrift As New Font("Arial", 9, FontStyle.Regular, GraphicsUnit.World)
+            Dim Spalten() As RectangleF = {New RectangleF(mPageBorderLeft * Punkte, 0, 350 * Punkte, 0), New RectangleF((mPageBorderLeft + 360) * Punkte, 0, (e.PageBounds.Width - 2 * mPageBorderLeft - 360) * Punkte, 0)}
             Dim y As Single = mPageBorderTop * Punkte
             Do While mDruckzeile < mDruckzeilen.Count
+                Dim Hoehe As Single = Schrift.GetHeight(e.Graphics)
+                For i As Integer = 0 To 1
+                    Hoehe = Math.Max(Hoehe, e.Graphics.MeasureString(mDruckzeilen(mDruckzeile)(i), Schrift, CInt(Spalten(i).Width)).Height)
+                Next
                 If y + Hoehe > (e.PageBounds.Bottom - mPageBorderTop) * Punkte Then
                     e.HasMorePages = True
                     Exit Sub
                 End If
-                e.Graphics.DrawString(mDruckzeilen(mDruckzeile)(0), Schrift, Brushes.Black, mPageBorderLeft * Punkte, y)
-                e.Graphics.DrawString(mDruckzeilen(mDruckzeile)(1), Schrift, Brushes.Black, (mPageBorderLeft + 440) * Punkte, y)
+                For i As Integer = 0 To 1
+                    e.Graphics.DrawString(mDruckzeilen(mDruckzeile)(i), Schrift, Brushes.Black, New RectangleF(Spalten(i).X, y, Spalten(i).Width, Hoehe))
+                Next
                 y += Hoehe
                 mDruckzeile += 1
             Loop

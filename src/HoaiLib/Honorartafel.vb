@@ -539,7 +539,17 @@ Public Class Honorartafel
     Public ReadOnly Property WiederholungHonorar() As Double
         Get
             If Not mWiederholungen Then Return 0
-            Return GrundhonorarBewertet * mWiederholungUser
+            Return Grundhonorar * BewertungBisPhase7 / 100 * mWiederholungUser
+        End Get
+    End Property
+
+    ''' <summary>
+    ''' Repeats reduce only the ratings of work phases 1 to 7 (§ 11 Abs. 2 HOAI 2009, § 22 Abs. 2 HOAI
+    ''' 2002, 1996, 1991).
+    ''' </summary>
+    Private ReadOnly Property BewertungBisPhase7() As Double
+        Get
+            Return Leistungsphasen.Take(7).Sum(Function(Phase) Phase.Bewertung)
         End Get
     End Property
 
@@ -559,8 +569,8 @@ Public Class Honorartafel
     ''' GrundhonorarGemindert at another input value, for the barometer.
     ''' </summary>
     Friend Function GrundhonorarGemindertBei(ByVal Eingang As Double) As Double
-        Dim Bewertet As Double = GrundhonorarBei(Eingang) * LeistungsphasenGesamtbewertung / 100
-        Return Bewertet * (1 + If(mUmbau, mUmbauUser, 0) + If(mWiederholungen, mWiederholungUser, 0))
+        Dim Honorar As Double = GrundhonorarBei(Eingang)
+        Return Honorar * (LeistungsphasenGesamtbewertung * (1 + If(mUmbau, mUmbauUser, 0)) + BewertungBisPhase7 * If(mWiederholungen, mWiederholungUser, 0)) / 100
     End Function
 
     Public Property AusgabeGewaehlt() As enumAusgabe

@@ -35,7 +35,9 @@ Public Class AusgabeTests
         Dim Fenster = Gebaeude()
         Standard.MyHonorarberechnung.PrintRechenweg = False
         Dim Seite As String = Drucken(Fenster)
-        Assert.Matches("Honorarzone\s+Honorarzone III", Seite)
+        Assert.Matches("Honorartafel\s+§ 34 Gebäude und raumbildende Ausbauten\n", Seite)
+        Assert.Matches("Honorarzone\s+Zone III", Seite)
+        Assert.Matches("Bauüberwachung – \(31,0 v\.H\.\)\s+15\.086,77 €", Seite)
         Assert.Matches("Grundhonorar\s+48.667,00 €", Seite)
         Assert.Matches("Nettohonorar\s+51.100,35 €", Seite)
         Assert.Matches("Bruttohonorar\s+60.809,42 €", Seite)

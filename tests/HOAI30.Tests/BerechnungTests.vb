@@ -14,7 +14,7 @@ Public Class BerechnungTests
         Assert.Equal("Fläche", Fenster.lblEingangswert.Text)
         Assert.Equal("0,50 ha", Fenster.txtEingangsangabe.Text)
         Assert.Equal(5, Fenster.cbxHonorarzone.Items.Count)
-        Assert.Equal("Honorarzone I", Fenster.cbxHonorarzone.Text)
+        Assert.Equal("Zone I", Fenster.cbxHonorarzone.Text)
         Assert.Equal("Klären der Aufgabenstellung und Ermitteln des Leistungsumfangs", Fenster.dgvLeistungsphasen(1, 0).Value)
         Assert.Equal("", Fenster.dgvLeistungsphasen(1, 5).Value)
         Assert.False(Fenster.optLeistungsbildSub1.Visible)
@@ -59,10 +59,18 @@ Public Class BerechnungTests
         Fenster.chkWiederholungen.Checked = True
         Assert.Equal("-50,00 %", Fenster.txtWiederholungSatz.Text)
         Eingeben(Fenster.txtUmbauSatz, "30")
-        Assert.Equal("38.933,60 €", Fenster.txtGrundhonorarGemindert.Text)
-        Assert.Equal("-9.733,40 €", Standard.MyRechnerForm.RechnerTeilformen(3).Ergebnistext)
+        ' Repeats reduce only phases 1 to 7 (66 v.H.): 48 667 € x (100 % + 30 % - 66 % x 50 %).
+        Assert.Equal("47.206,99 €", Fenster.txtGrundhonorarGemindert.Text)
+        Assert.Equal("-1.460,01 €", Standard.MyRechnerForm.RechnerTeilformen(3).Ergebnistext)
         Fenster.chkUmbauten.Checked = False
-        Assert.Equal("24.333,50 €", Fenster.txtGrundhonorarGemindert.Text)
+        Fenster.cbxhonorarsatz.SelectedIndex = 3
+        Eingeben(Fenster.txtEingangsangabe, "275.000")
+        Assert.Equal("34.937,50 €", Fenster.txtGrundhonorar.Text)
+        Assert.Equal("-11.529,38 €", Fenster.txtWiederholungHonorar.Text)
+        Bewerten(Fenster, 7, 30)
+        Assert.Equal("-11.529,38 €", Fenster.txtWiederholungHonorar.Text)
+        Bewerten(Fenster, 0, 1)
+        Assert.Equal("-11.180,00 €", Fenster.txtWiederholungHonorar.Text)
         ' Flächenplanung knows neither.
         Fenster.cbxParargraph.SelectedIndex = 0
         Fenster.chkWiederholungen.Checked = True
@@ -101,6 +109,8 @@ Public Class BerechnungTests
         Assert.False(Fenster.SplitContainer1.Panel2Collapsed)
         Assert.Equal("0,81 €", Fenster.lblDifferenz01.Text)
         Assert.Equal("80,73 €", Fenster.lblDifferenz03.Text)
+        Fenster.chkWiederholungen.Checked = True
+        Assert.Equal("54,09 €", Fenster.lblDifferenz03.Text)
         Fenster.cmdReset.PerformClick()
         Assert.Equal("0,00 €", Fenster.txtBarometer.Text)
         Eingeben(Fenster.txtEingangsangabe, "400.000")
@@ -171,7 +181,7 @@ Public Class BerechnungTests
         Assert.Equal(230, Fenster.gbxLeistungsphasen.Height)
         Klicken(Fenster.picGrundhonorar)
         Assert.Equal(20, Fenster.gbxGrundhonorar.Height)
-        Assert.Equal("HZ: Honorarzone I; Satz: 0,00 %; Honorar = 2.182,00 €", Fenster.lblGrundhonorar.Text)
+        Assert.Equal("HZ: Zone I; Satz: 0,00 %; Honorar = 2.182,00 €", Fenster.lblGrundhonorar.Text)
         Klicken(Fenster.picGrundhonorar)
         Assert.Equal(85, Fenster.gbxGrundhonorar.Height)
     End Sub
