@@ -62,6 +62,35 @@ Public Class DateiTests
     End Sub
 
     <Fact>
+    Public Sub OptionenGeltenFuerNeueBerechnungenAbbrechenLaesstSieStehen()
+        Dim Fenster = Hauptfenster()
+        Dim Einstellungen = HOAI30.My.MySettings.Default
+        Try
+            Assert.Contains("Optionen", Beantworten(Sub() Fenster.mnuOptionen.PerformClick(), New Action(Of Form)(
+                Sub(Dialog As frmOptions)
+                    Dialog.cbxHOAITafel.SelectedIndex = 8
+                    Dialog.txtNebenkostensatz.Text = "7,00 %"
+                    Dialog.OK_Button.PerformClick()
+                End Sub)))
+            Assert.Equal(8S, Einstellungen.HOAITafel)
+            Assert.Equal(0.07, Einstellungen.Nebenkostensatz, 6)
+            Fenster.mnuNeu.PerformClick()
+            Assert.Equal("§ 43", Fenster.cbxParargraph.Text)
+            Assert.Equal("7,00 %", Fenster.txtNebenkostensatz.Text)
+
+            Beantworten(Sub() Fenster.mnuOptionen.PerformClick(), New Action(Of Form)(
+                Sub(Dialog As frmOptions)
+                    Dialog.txtNebenkostensatz.Text = "9,00 %"
+                    Dialog.Cancel_Button.PerformClick()
+                End Sub))
+            Assert.Equal(0.07, Einstellungen.Nebenkostensatz, 6)
+        Finally
+            ' The settings as they were stored before the test.
+            Einstellungen.Reload()
+        End Try
+    End Sub
+
+    <Fact>
     Public Sub AbgebrochenesSpeichernBeimSchliessenHaeltDasFensterOffen()
         Dim Fenster = Hauptfenster()
         Eingeben(Fenster.txtEingangsangabe, "300.000")

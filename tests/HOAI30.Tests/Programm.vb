@@ -91,8 +91,8 @@ Public Module Programm
 
     ''' <summary>
     ''' Answers the modal windows that come up while Aktion runs, in turn with the answers given
-    ''' (the last one again for any further): a DialogResult, or a file name that is typed into
-    ''' the file dialog and confirmed. Returns the windows' titles.
+    ''' (the last one again for any further): a DialogResult, a file name that is typed into the
+    ''' file dialog and confirmed, or what is done in the window. Returns the windows' titles.
     ''' </summary>
     Friend Function Beantworten(ByVal Aktion As Action, ByVal ParamArray Antworten() As Object) As List(Of String)
         Dim Titel As New List(Of String)
@@ -103,7 +103,9 @@ Public Module Programm
                                          If Fenster.Modal Then
                                              Dim Antwort As Object = Antworten(Math.Min(Titel.Count, Antworten.Length - 1))
                                              Titel.Add(Fenster.Text)
-                                             If TypeOf Antwort Is String Then
+                                             If TypeOf Antwort Is Action(Of Form) Then
+                                                 DirectCast(Antwort, Action(Of Form))(Fenster)
+                                             ElseIf TypeOf Antwort Is String Then
                                                  Fenster.Controls.OfType(Of ComboBox).First(Function(Feld) Not Feld.Text.Contains("*")).Text = Antwort
                                                  Fenster.Controls.OfType(Of Button).First(Function(Knopf) Knopf.Text = "Save" OrElse Knopf.Text = "Open").PerformClick()
                                              Else
