@@ -498,10 +498,17 @@ Public Class Honorartafel
 
     Public ReadOnly Property UmbauHonorar() As Double
         Get
-            If Not mUmbau Then Return 0
-            Return GrundhonorarBewertet * mUmbauUser
+            Return UmbauHonorarAus(Grundhonorar)
         End Get
     End Property
+
+    ''' <summary>
+    ''' The surcharge that a base fee gives: on all rated phases.
+    ''' </summary>
+    Private Function UmbauHonorarAus(ByVal Honorar As Double) As Double
+        If Not mUmbau Then Return 0
+        Return Honorar * LeistungsphasenGesamtbewertung / 100 * mUmbauUser
+    End Function
 
     Public Property Wiederholungen() As Boolean
         Get
@@ -538,20 +545,18 @@ Public Class Honorartafel
 
     Public ReadOnly Property WiederholungHonorar() As Double
         Get
-            If Not mWiederholungen Then Return 0
-            Return Grundhonorar * BewertungBisPhase7 / 100 * mWiederholungUser
+            Return WiederholungHonorarAus(Grundhonorar)
         End Get
     End Property
 
     ''' <summary>
-    ''' Repeats reduce only the ratings of work phases 1 to 7 (§ 11 Abs. 2 HOAI 2009, § 22 Abs. 2 HOAI
-    ''' 2002, 1996, 1991).
+    ''' The reduction that a base fee gives: repeats reduce only the ratings of work phases 1 to 7
+    ''' (§ 11 Abs. 2 HOAI 2009, § 22 Abs. 2 HOAI 2002, 1996, 1991).
     ''' </summary>
-    Private ReadOnly Property BewertungBisPhase7() As Double
-        Get
-            Return Leistungsphasen.Take(7).Sum(Function(Phase) Phase.Bewertung)
-        End Get
-    End Property
+    Private Function WiederholungHonorarAus(ByVal Honorar As Double) As Double
+        If Not mWiederholungen Then Return 0
+        Return Honorar * Leistungsphasen.Take(7).Sum(Function(Phase) Phase.Bewertung) / 100 * mWiederholungUser
+    End Function
 
     Public ReadOnly Property Erhoehung() As Double
         Get
@@ -570,7 +575,7 @@ Public Class Honorartafel
     ''' </summary>
     Friend Function GrundhonorarGemindertBei(ByVal Eingang As Double) As Double
         Dim Honorar As Double = GrundhonorarBei(Eingang)
-        Return Honorar * (LeistungsphasenGesamtbewertung * (1 + If(mUmbau, mUmbauUser, 0)) + BewertungBisPhase7 * If(mWiederholungen, mWiederholungUser, 0)) / 100
+        Return Honorar * LeistungsphasenGesamtbewertung / 100 + UmbauHonorarAus(Honorar) + WiederholungHonorarAus(Honorar)
     End Function
 
     Public Property AusgabeGewaehlt() As enumAusgabe
