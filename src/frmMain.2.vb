@@ -746,14 +746,17 @@ Partial Public Class frmMain
     End Sub
 
     Private Sub dgvLeistungsphasen_CellEndEdit(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles dgvLeistungsphasen.CellEndEdit
-        ' An empty cell or a lone comma is set to 0 first, because converting either to Double
-        ' with CType throws.
-        If dgvLeistungsphasen.CurrentCell.Value.ToString = "" Or dgvLeistungsphasen.CurrentCell.Value.ToString = "," Then
+        ' Text that is no number, such as an empty cell or a lone comma, is set to 0 first,
+        ' because converting it to Double with CType throws.
+        If Not IsNumeric(dgvLeistungsphasen.CurrentCell.Value) Then
             dgvLeistungsphasen.CurrentCell.Value = 0
         End If
         ' The grid row maps to the Leistungsphasen index, matching how the rows are filled in
-        ' cbxParargraph_SelectedIndexChanged.
-        MyHonorartafel.Leistungsphasen(dgvLeistungsphasen.CurrentCellAddress.Y).Bewertung = CType(dgvLeistungsphasen.CurrentCell.Value, Double)
+        ' cbxParargraph_SelectedIndexChanged. A row that was blanked while its edit was open (a
+        ' calculation with fewer phases opened meanwhile) has no phase to rate.
+        If dgvLeistungsphasen.CurrentCellAddress.Y < MyHonorartafel.Leistungsphasen.Count Then
+            MyHonorartafel.Leistungsphasen(dgvLeistungsphasen.CurrentCellAddress.Y).Bewertung = CType(dgvLeistungsphasen.CurrentCell.Value, Double)
+        End If
         MyRechnerForm.ReDraw(False)
     End Sub
 

@@ -49,6 +49,28 @@ Public Class DateiTests
         Assert.False(Standard.MyHonorarberechnung.DataChanged)
     End Sub
 
+    ''' <summary>
+    ''' Phase 9's rating is still being typed when a calculation of five phases (§ 20) opens:
+    ''' leaving the cell then rates no phase and the program goes on.
+    ''' </summary>
+    <Fact>
+    Public Sub OffeneBewertungEinerPhaseDieDieGeoeffneteTafelNichtHat()
+        File.Delete(Datei)
+        Dim Fenster = Hauptfenster()
+        Fenster.cbxParargraph.SelectedIndex = 0
+        Beantworten(Sub() Fenster.mnuSpeichernUnter.PerformClick(), Datei)
+        Fenster = Hauptfenster()
+        With Fenster.dgvLeistungsphasen
+            .CurrentCell = .Item(2, 8)
+            .EditingControl.Text = "5"
+            Beantworten(Sub() Fenster.mnuOeffnen.PerformClick(), Datei)
+            .EndEdit()
+            Assert.Equal("", .Item(2, 8).Value)
+        End With
+        Assert.Equal("§ 20", Fenster.cbxParargraph.Text)
+        Assert.Equal("100,0", Fenster.txtGesamtbewertung.Text)
+    End Sub
+
     <Fact>
     Public Sub NeuBeginntNachRueckfrageMitDerTafelAusDenEinstellungen()
         Dim Fenster = Berechnung2002()
