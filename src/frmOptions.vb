@@ -2,20 +2,21 @@ Public Class frmOptions
 
 	Public Sub New()
 		InitializeComponent()
-		' The table list must be filled before frmOptReDraw, which selects the saved table by its
-		' index in this list.
+		' frmOptReDraw chooses the saved edition, which fills the table list of that edition, and
+		' then selects the saved table by its index in this list.
 		LoadTafeln()
 		frmOptReDraw()
 	End Sub
     ''' <summary>
     ''' Appends to cbxHOAITafel without clearing it, so callers clear the list before calling again.
-    ''' Edition 7 lists 18 tables and every other edition 19. Settings store a table only as its
-    ''' position here, so reordering these entries changes which table a saved index means.
+    ''' It lists the tables of the edition chosen in cbxHOAIAusgabe: 2009 (the first entry) has 18
+    ''' tables and every other edition 19. Settings store a table only as its position here, so
+    ''' reordering these entries changes which table a saved index means.
     ''' </summary>
     Public Sub LoadTafeln()
         With Me
-            Select Case My.Settings.HOAIAusgabe
-                Case 7
+            Select Case .cbxHOAIAusgabe.SelectedIndex
+                Case 0
                     .cbxHOAITafel.Items.Add("§ 20")
                     .cbxHOAITafel.Items.Add("§ 21")
                     .cbxHOAITafel.Items.Add("§ 28")
@@ -242,28 +243,10 @@ Public Class frmOptions
     End Sub
 
     ''' <summary>
-    ''' The edition setting is written here as soon as the selection changes, before OK. Cancel does
-    ''' not undo it.
+    ''' The table list follows the chosen edition. The edition setting is written by OK only, so
+    ''' Cancel leaves it, and with it the saved table, as they were.
     ''' </summary>
     Private Sub cbxHOAIAusgabe_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cbxHOAIAusgabe.SelectedIndexChanged
-        Select Case cbxHOAIAusgabe.SelectedIndex
-            Case 0
-                My.Settings.HOAIAusgabe = 7
-            Case 1
-                My.Settings.HOAIAusgabe = 6
-            Case 2
-                My.Settings.HOAIAusgabe = 5
-            Case 3
-                My.Settings.HOAIAusgabe = 4
-            Case 4
-                My.Settings.HOAIAusgabe = 3
-            Case 5
-                My.Settings.HOAIAusgabe = 2
-            Case 6
-                My.Settings.HOAIAusgabe = 1
-            Case 7
-                My.Settings.HOAIAusgabe = 0
-        End Select
         cbxHOAITafel.Items.Clear()
         Call LoadTafeln()
         cbxHOAITafel.SelectedIndex = 0

@@ -106,6 +106,29 @@ Public Class DateiTests
                     Dialog.Cancel_Button.PerformClick()
                 End Sub))
             Assert.Equal(0.07, Einstellungen.Nebenkostensatz, 6)
+
+            ' HOAI 2002 § 99, its 19th table, with OK, then HOAI 2009 chosen and cancelled: the
+            ' edition stays, and the dialog made anew, as at the next start, opens on § 99.
+            Beantworten(Sub() Fenster.mnuOptionen.PerformClick(), New Action(Of Form)(
+                Sub(Dialog As frmOptions)
+                    Dialog.cbxHOAIAusgabe.SelectedIndex = 1
+                    Dialog.cbxHOAITafel.SelectedIndex = 18
+                    Dialog.OK_Button.PerformClick()
+                End Sub))
+            Beantworten(Sub() Fenster.mnuOptionen.PerformClick(), New Action(Of Form)(
+                Sub(Dialog As frmOptions)
+                    Dialog.cbxHOAIAusgabe.SelectedIndex = 0
+                    Dialog.Cancel_Button.PerformClick()
+                End Sub))
+            Assert.Equal(6S, Einstellungen.HOAIAusgabe)
+            HOAI30.My.MyProject.Forms.frmOptions.Dispose()
+            Dim Tafel As String = Nothing
+            Beantworten(Sub() Fenster.mnuOptionen.PerformClick(), New Action(Of Form)(
+                Sub(Dialog As frmOptions)
+                    Tafel = Dialog.cbxHOAITafel.Text
+                    Dialog.Cancel_Button.PerformClick()
+                End Sub))
+            Assert.Equal("§ 99", Tafel)
         Finally
             ' The settings as they were stored before the test.
             Einstellungen.Reload()
