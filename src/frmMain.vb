@@ -308,6 +308,7 @@ Partial Public Class frmMain
                     End If
 
                     Standard.MyRechnerForm.ReDraw(False)
+                    Me.ResumeLayout()
 
                 ' No closes without saving.
                 Case MsgBoxResult.No
