@@ -189,18 +189,4 @@ Public Class DateiTests
         Assert.Equal(Inhalt, File.ReadAllText(Datei))
     End Sub
 
-    ''' <summary>
-    ''' Waits for the shown window with this title and sends it the keys.
-    ''' </summary>
-    Private Sub Tastatur(ByVal Titel As String, ByVal Tasten As String)
-        For i As Integer = 1 To 100
-            Using Suche As Process = Process.Start(New ProcessStartInfo("xdotool", "search --onlyvisible --name """ & Titel & """ windowfocus --sync sleep 0.5 key " & Tasten) With {.UseShellExecute = False, .RedirectStandardOutput = True, .RedirectStandardError = True})
-                Suche.WaitForExit()
-                If Suche.ExitCode = 0 Then Exit Sub
-            End Using
-            Threading.Thread.Sleep(200)
-        Next
-        Throw New TimeoutException(Titel)
-    End Sub
-
 End Class

@@ -1,3 +1,4 @@
+Imports System.IO
 Imports HOAI30
 
 ''' <summary>
@@ -17,6 +18,33 @@ Public Class HauptfensterTests
         Assert.Equal("25.565,00 €", Fenster.txtEingangsangabe.Text)
         Assert.Equal("2.182,00 €", Fenster.txtGrundhonorar.Text)
         Assert.True(Fenster.Visible)
+    End Sub
+
+    ''' <summary>
+    ''' The program itself on its first start, ended with Datei › Beenden: every setting is stored
+    ''' with its value, also those it never set (stored empty, the view's text setting fails the
+    ''' next start once a crash has ended a run before the window's closing set it).
+    ''' </summary>
+    <Fact>
+    Public Sub BeendenSpeichertJedeEinstellungMitIhremWert()
+        Dim Ordner As String = Path.Combine(Path.GetTempPath(), "HOAI30-Einstellungen")
+        If Directory.Exists(Ordner) Then Directory.Delete(Ordner, True)
+        Dim Start As New ProcessStartInfo("mono", """" & Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "HOAI30.exe") & """") With {.UseShellExecute = False}
+        Start.EnvironmentVariables("XDG_DATA_HOME") = Ordner
+        Dim Fenster = Hauptfenster()
+        Beantworten(Sub() Fenster.Close(), DialogResult.No)
+        MitProbezeit(0, Sub()
+                            Using Prozess As Process = Process.Start(Start)
+                                Try
+                                    Tastatur("HOAI-Honorarrechner 3.0", "alt+d sleep 0.5 key b")
+                                    Assert.True(Prozess.WaitForExit(20000))
+                                Finally
+                                    If Not Prozess.HasExited Then Prozess.Kill()
+                                End Try
+                            End Using
+                        End Sub)
+        Dim Werte = XDocument.Load(Directory.GetFiles(Ordner, "user.config", SearchOption.AllDirectories).Single()).Descendants("value")
+        Assert.Equal(17, Werte.Count(Function(Wert) Wert.Value.Trim() <> ""))
     End Sub
 
     <Fact>
