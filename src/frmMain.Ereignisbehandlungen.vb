@@ -86,11 +86,10 @@ Partial Public Class frmMain
         ' ratings and base amount.
         Dim intTafel As Short = MyHonorartafel.Tafelindex
 
-        ' Edition codes used by AusgabeGewaehlt: 7 = 2009, 6 = 2002, 5 = 1996, 4 = 1991.
-        If MyHonorarberechnung.AusgabeGewaehlt <> 7 Then
+        If MyHonorarberechnung.AusgabeGewaehlt <> enumAusgabe.HOAI2009 Then
             MyHonorarberechnung.Honorartafeln.Clear()
             MyHonorarberechnung.Load_2009()
-            MyHonorarberechnung.AusgabeGewaehlt = 7
+            MyHonorarberechnung.AusgabeGewaehlt = enumAusgabe.HOAI2009
             Dim honorartafel As HoaiLib.Honorartafel
 
             Me.cbxParargraph.Items.Clear()
@@ -156,14 +155,14 @@ Partial Public Class frmMain
         Dim honorartafel As HoaiLib.Honorartafel
 
         'nur etwas geschehen lassen, wenn Auflage gewechselt wird
-        If MyHonorarberechnung.AusgabeGewaehlt <> 6 Then
+        If MyHonorarberechnung.AusgabeGewaehlt <> enumAusgabe.HOAI2002 Then
             ' Editions 2002, 1996 and 1991 all use the table set from Load_2002 and differ only in
             ' AusgabeGewaehlt. The list is rebuilt only when coming from 2009. Between the older
             ' editions, changing the code and redrawing is enough.
-            If MyHonorarberechnung.AusgabeGewaehlt = 7 Then
+            If MyHonorarberechnung.AusgabeGewaehlt = enumAusgabe.HOAI2009 Then
                 MyHonorarberechnung.Honorartafeln.Clear()
                 MyHonorarberechnung.Load_2002()
-                MyHonorarberechnung.AusgabeGewaehlt = 6
+                MyHonorarberechnung.AusgabeGewaehlt = enumAusgabe.HOAI2002
 
                 'Combobox der Tafeln leeren und neu befüllen und Tafelnummerumsetzen
                 Me.cbxParargraph.Items.Clear()
@@ -214,7 +213,7 @@ Partial Public Class frmMain
                 End Select
 
             Else
-                MyHonorarberechnung.AusgabeGewaehlt = 6
+                MyHonorarberechnung.AusgabeGewaehlt = enumAusgabe.HOAI2002
                 MyRechnerForm.ReDraw(False)
 
             End If
@@ -228,13 +227,13 @@ Partial Public Class frmMain
         Dim Honorartafel As HoaiLib.Honorartafel
 
         'nur etwas geschehen lassen, wenn Auflage gewechselt wird
-        If MyHonorarberechnung.AusgabeGewaehlt <> 5 Then
-            If MyHonorarberechnung.AusgabeGewaehlt = 7 Then
+        If MyHonorarberechnung.AusgabeGewaehlt <> enumAusgabe.HOAI1996 Then
+            If MyHonorarberechnung.AusgabeGewaehlt = enumAusgabe.HOAI2009 Then
                 MyHonorarberechnung.Honorartafeln.Clear()
                 ' Load_2002 also supplies the 1996 tables; the edition code set next selects the
                 ' 1996 values.
                 MyHonorarberechnung.Load_2002()
-                MyHonorarberechnung.AusgabeGewaehlt = 5
+                MyHonorarberechnung.AusgabeGewaehlt = enumAusgabe.HOAI1996
 
                 'Combobox der Tafeln leeren und neu befüllen und Tafelnummerumsetzen
                 Me.cbxParargraph.Items.Clear()
@@ -282,7 +281,7 @@ Partial Public Class frmMain
                 End Select
 
             Else
-                MyHonorarberechnung.AusgabeGewaehlt = 5
+                MyHonorarberechnung.AusgabeGewaehlt = enumAusgabe.HOAI1996
                 MyRechnerForm.ReDraw(False)
 
             End If
@@ -295,13 +294,13 @@ Partial Public Class frmMain
         Dim Honorartafel As HoaiLib.Honorartafel
 
         'nur etwas geschehen lassen, wenn Auflage gewechselt wird
-        If MyHonorarberechnung.AusgabeGewaehlt <> 4 Then
-            If MyHonorarberechnung.AusgabeGewaehlt = 7 Then
+        If MyHonorarberechnung.AusgabeGewaehlt <> enumAusgabe.HOAI1991 Then
+            If MyHonorarberechnung.AusgabeGewaehlt = enumAusgabe.HOAI2009 Then
                 MyHonorarberechnung.Honorartafeln.Clear()
                 ' Load_2002 also supplies the 1991 tables; the edition code set next selects the
                 ' 1991 values.
                 MyHonorarberechnung.Load_2002()
-                MyHonorarberechnung.AusgabeGewaehlt = 4
+                MyHonorarberechnung.AusgabeGewaehlt = enumAusgabe.HOAI1991
 
                 'Combobox der Tafeln leeren und neu befüllen und Tafelnummerumsetzen
                 Me.cbxParargraph.Items.Clear()
@@ -350,7 +349,7 @@ Partial Public Class frmMain
                 End Select
 
             Else
-                MyHonorarberechnung.AusgabeGewaehlt = 4
+                MyHonorarberechnung.AusgabeGewaehlt = enumAusgabe.HOAI1991
                 MyRechnerForm.ReDraw(False)
 
             End If
@@ -379,29 +378,27 @@ Partial Public Class frmMain
 #Region "Anpassen"
 
     Private Sub mnuLineareExtrapolation_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuLineareExtrapolation.Click
-        ' Adjustment method codes read by the table: 1 linear extrapolation, 2 RifT, 3 AHOi, 4
-        ' AHOh, 5 HIV. The menu order does not follow the numbering.
-        MyHonorartafel.FortschreibungGewaehlt = 1
+        MyHonorartafel.FortschreibungGewaehlt = enumFortschreibung.LinEx
         MyRechnerForm.ReDraw(False)
     End Sub
 
     Private Sub mnuRifT_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuRifT.Click
-        MyHonorartafel.FortschreibungGewaehlt = 2
+        MyHonorartafel.FortschreibungGewaehlt = enumFortschreibung.RifT
         MyRechnerForm.ReDraw(False)
     End Sub
 
     Private Sub mnuHIV_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuHIV.Click
-        MyHonorartafel.FortschreibungGewaehlt = 5
+        MyHonorartafel.FortschreibungGewaehlt = enumFortschreibung.HIVKom
         MyRechnerForm.ReDraw(False)
     End Sub
 
     Private Sub mnuAHOi_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuAHOi.Click
-        MyHonorartafel.FortschreibungGewaehlt = 3
+        MyHonorartafel.FortschreibungGewaehlt = enumFortschreibung.AHOi
         MyRechnerForm.ReDraw(False)
     End Sub
 
     Private Sub mnuAHOh_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuAHOh.Click
-        MyHonorartafel.FortschreibungGewaehlt = 4
+        MyHonorartafel.FortschreibungGewaehlt = enumFortschreibung.AHOh
         MyRechnerForm.ReDraw(False)
     End Sub
 
@@ -582,20 +579,20 @@ Partial Public Class frmMain
             'Eingangsangabe bei Wechsel der Anpassung auf Standardwerte setzen
             With MyHonorartafel
                 ' The default base amount is column 0 of the first fee row of the selected
-                ' edition. For codes 3 to 0 the previous value is kept.
+                ' edition. For the editions before 1991 the previous value is kept.
                 Select Case .AusgabeGewaehlt
-                    Case 7 : .Eingangsangabe = .Honorarzeilen2009(0).Spalte0
-                    Case 6 : .Eingangsangabe = .Honorarzeilen2002(0).Spalte0
-                    Case 5 : .Eingangsangabe = .Honorarzeilen1996(0).Spalte0
-                    Case 4 : .Eingangsangabe = .Honorarzeilen1991(0).Spalte0
-                    Case 3
-                    Case 2
-                    Case 1
-                    Case 0
+                    Case enumAusgabe.HOAI2009 : .Eingangsangabe = .Honorarzeilen2009(0).Spalte0
+                    Case enumAusgabe.HOAI2002 : .Eingangsangabe = .Honorarzeilen2002(0).Spalte0
+                    Case enumAusgabe.HOAI1996 : .Eingangsangabe = .Honorarzeilen1996(0).Spalte0
+                    Case enumAusgabe.HOAI1991 : .Eingangsangabe = .Honorarzeilen1991(0).Spalte0
+                    Case enumAusgabe.HOAI1988
+                    Case enumAusgabe.HOAI1985
+                    Case enumAusgabe.HOAI1977
+                    Case enumAusgabe.HOAI1971
                 End Select
 
                 'von DM nach Euro umrechnen
-                If .AusgabeGewaehlt < 6 And .EuroStattDM Then
+                If .AusgabeGewaehlt < enumAusgabe.HOAI2002 And .EuroStattDM Then
                     .Eingangsangabe /= 1.95583
                 End If
             End With

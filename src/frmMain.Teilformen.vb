@@ -525,10 +525,10 @@ Partial Public Class frmMain
 
         End If
 
-        ' The tables are emptied and reloaded for the edition stored in the settings; 7 loads the
-        ' 2009 tables, any other value loads the 2002 tables.
+        ' The tables are emptied and reloaded for the edition stored in the settings; 2009 loads
+        ' the 2009 tables, any other edition loads the 2002 tables.
         MyHonorarberechnung.Honorartafeln.Clear()
-        If My.Settings.HOAIAusgabe = 7 Then
+        If My.Settings.HOAIAusgabe = enumAusgabe.HOAI2009 Then
             MyHonorarberechnung.Load_2009()
         Else
             MyHonorarberechnung.Load_2002()
@@ -546,21 +546,21 @@ Partial Public Class frmMain
             .Zone = 0
             .HonorarsatzIndex = 0
             .Honorarsatz = 0
-            ' The entry value starts at the first row of the chosen edition's table; editions 3 to
-            ' 0 leave it as it is.
+            ' The entry value starts at the first row of the chosen edition's table; the editions
+            ' before 1991 leave it as it is.
             Select Case .AusgabeGewaehlt
-                Case 7
+                Case enumAusgabe.HOAI2009
                     .Eingangsangabe = .Honorarzeilen2009(0).Spalte0
-                Case 6
+                Case enumAusgabe.HOAI2002
                     .Eingangsangabe = .Honorarzeilen2002(0).Spalte0
-                Case 5
+                Case enumAusgabe.HOAI1996
                     .Eingangsangabe = .Honorarzeilen1996(0).Spalte0
-                Case 4
+                Case enumAusgabe.HOAI1991
                     .Eingangsangabe = .Honorarzeilen1991(0).Spalte0
-                Case 3
-                Case 2
-                Case 1
-                Case 0
+                Case enumAusgabe.HOAI1988
+                Case enumAusgabe.HOAI1985
+                Case enumAusgabe.HOAI1977
+                Case enumAusgabe.HOAI1971
             End Select
 
         End With

@@ -75,25 +75,25 @@ Public Class frmOptions
             ' as "19,00 %".
             .txtNebenkostensatz.Text = Format(My.Settings.Nebenkostensatz, "#,##0.00 %")
             .txtMehrwertsteuersatz.Text = Format(My.Settings.Mehrwertsteuersatz, "#,##0.00 %")
-			' The combo position is 7 minus the setting, so 7 maps to the first item. Each
+			' The combo lists the editions from the newest, so 2009 is the first item. Each
 			' assignment fires cbxHOAIAusgabe_SelectedIndexChanged, which reloads the table list
 			' and selects its first entry.
 			Select Case My.Settings.HOAIAusgabe
-				Case 7
+				Case enumAusgabe.HOAI2009
 					.cbxHOAIAusgabe.SelectedIndex = 0
-				Case 6
+				Case enumAusgabe.HOAI2002
 					.cbxHOAIAusgabe.SelectedIndex = 1
-				Case 5
+				Case enumAusgabe.HOAI1996
 					.cbxHOAIAusgabe.SelectedIndex = 2
-				Case 4
+				Case enumAusgabe.HOAI1991
 					.cbxHOAIAusgabe.SelectedIndex = 3
-				Case 3
+				Case enumAusgabe.HOAI1988
 					.cbxHOAIAusgabe.SelectedIndex = 4
-				Case 2
+				Case enumAusgabe.HOAI1985
 					.cbxHOAIAusgabe.SelectedIndex = 5
-				Case 1
+				Case enumAusgabe.HOAI1977
 					.cbxHOAIAusgabe.SelectedIndex = 6
-				Case 0
+				Case enumAusgabe.HOAI1971
 					.cbxHOAIAusgabe.SelectedIndex = 7
 			End Select
 
@@ -134,13 +134,13 @@ Public Class frmOptions
 
             Select Case cbxHOAIAusgabe.SelectedIndex
                 Case 0
-                    My.Settings.HOAIAusgabe = 7
+                    My.Settings.HOAIAusgabe = enumAusgabe.HOAI2009
                 Case 1
-                    My.Settings.HOAIAusgabe = 6
+                    My.Settings.HOAIAusgabe = enumAusgabe.HOAI2002
                 Case 2
-                    My.Settings.HOAIAusgabe = 5
+                    My.Settings.HOAIAusgabe = enumAusgabe.HOAI1996
                 Case 3
-                    My.Settings.HOAIAusgabe = 4
+                    My.Settings.HOAIAusgabe = enumAusgabe.HOAI1991
             End Select
 
             My.Settings.HOAITafel = cbxHOAITafel.SelectedIndex
