@@ -421,7 +421,7 @@ Partial Public Class frmMain
 
     Private Sub mnuHilfe_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuHilfe.Click
         Try
-            Help.ShowHelp(CType(Me, Form), Me.HelpProvider1.HelpNamespace, HelpNavigator.Topic, "files\copyright.html")
+            Help.ShowHelp(Me, Me.HelpProvider1.HelpNamespace, HelpNavigator.Topic, "files\copyright.html")
         Catch ex As Exception
             MsgBox("Fehler beim anzeigen der Hilfedatei")
         End Try
@@ -433,7 +433,7 @@ Partial Public Class frmMain
 
     Private Sub mnuHOAI_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuHOAI.Click
         Try
-            Help.ShowHelp(CType(Me, Form), Me.HelpProvider2.HelpNamespace)
+            Help.ShowHelp(Me, Me.HelpProvider2.HelpNamespace)
         Catch ex As Exception
             MsgBox("Fehler beim anzeigen der HOAI")
         End Try

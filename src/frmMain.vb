@@ -81,8 +81,8 @@ Partial Public Class frmMain
         Next
 
         ' These are provisional help paths. Load sets them again after checking the folder name.
-        Me.HelpProvider1.HelpNamespace = Application.StartupPath.ToString + "\hoai30.chm"
-        Me.HelpProvider2.HelpNamespace = Application.StartupPath.ToString + "\hoaidigital.chm"
+        Me.HelpProvider1.HelpNamespace = Application.StartupPath + "\hoai30.chm"
+        Me.HelpProvider2.HelpNamespace = Application.StartupPath + "\hoaidigital.chm"
 
         LoadSettings()
 
@@ -280,12 +280,11 @@ Partial Public Class frmMain
     End Sub
 
     Private Sub frmMain_FormClosing(ByVal sender As System.Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
-        Dim strAbfrage As String = "Möchten Sie die Änderungen speichern?"
         Dim result As MsgBoxResult
 
         If Standard.MyHonorarberechnung.DataChanged Then
 
-            result = MsgBox(strAbfrage, MsgBoxStyle.Question + MsgBoxStyle.YesNoCancel, "HOAI-Honorarrechner")
+            result = MsgBox("Möchten Sie die Änderungen speichern?", MsgBoxStyle.Question + MsgBoxStyle.YesNoCancel, "HOAI-Honorarrechner")
 
             Select Case result
 

@@ -129,8 +129,8 @@ Public Class frmOptions
             End If
             ' The box shows a percent number, so dividing by 100 stores the fraction. For example,
             ' "5,00 %" is stored as 0.05.
-            My.Settings.Nebenkostensatz = CDbl(GetValFromString(txtNebenkostensatz.Text)) / 100.0#
-            My.Settings.Mehrwertsteuersatz = CDbl(GetValFromString(txtMehrwertsteuersatz.Text)) / 100.0#
+            My.Settings.Nebenkostensatz = GetValFromString(txtNebenkostensatz.Text) / 100.0#
+            My.Settings.Mehrwertsteuersatz = GetValFromString(txtMehrwertsteuersatz.Text) / 100.0#
 
             Select Case cbxHOAIAusgabe.SelectedIndex
                 Case 0
@@ -203,13 +203,13 @@ Public Class frmOptions
         ' so 19 becomes "19,00 %".
         If Asc(e.KeyChar) = 13 Then
             e.KeyChar = ""
-            txtNebenkostensatz.Text = Format(CDbl(GetValFromString(txtNebenkostensatz.Text)) / 100.0#, "#,##0.00 %")
+            txtNebenkostensatz.Text = Format(GetValFromString(txtNebenkostensatz.Text) / 100.0#, "#,##0.00 %")
             txtNebenkostensatz.SelectAll()
         End If
     End Sub
 
     Private Sub txtNebenkostensatz_Validated(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtNebenkostensatz.Validated
-        txtNebenkostensatz.Text = Format(CDbl(GetValFromString(txtNebenkostensatz.Text)) / 100.0#, "#,##0.00%")
+        txtNebenkostensatz.Text = Format(GetValFromString(txtNebenkostensatz.Text) / 100.0#, "#,##0.00%")
     End Sub
     Private Sub txtMehrwertsteuersatz_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtMehrwertsteuersatz.KeyPress
         If Asc(e.KeyChar) = 3 Or Asc(e.KeyChar) = 22 Then Exit Sub
@@ -225,13 +225,13 @@ Public Class frmOptions
         End If
         If Asc(e.KeyChar) = 13 Then
             e.KeyChar = ""
-            txtMehrwertsteuersatz.Text = Format(CDbl(GetValFromString(txtMehrwertsteuersatz.Text)) / 100.0#, "#,##0.00 %")
+            txtMehrwertsteuersatz.Text = Format(GetValFromString(txtMehrwertsteuersatz.Text) / 100.0#, "#,##0.00 %")
             txtMehrwertsteuersatz.SelectAll()
         End If
     End Sub
 
     Private Sub txtMehrwertsteuersatz_Validated(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtMehrwertsteuersatz.Validated
-        txtMehrwertsteuersatz.Text = Format(CDbl(GetValFromString(txtMehrwertsteuersatz.Text)) / 100.0#, "#,##0.00 %")
+        txtMehrwertsteuersatz.Text = Format(GetValFromString(txtMehrwertsteuersatz.Text) / 100.0#, "#,##0.00 %")
     End Sub
 
     ''' <summary>
